@@ -31,6 +31,8 @@ Public Class Main
             Me.InitializeStats()
             Me.InitializeApplicationVersion()
             Me.InitializeLoLClientVersion()
+            Me._Timer = New System.Timers.Timer(1000) With {.SynchronizingObject = Me}
+            Me._Timer.Start()
         End If
         MetroRadioButton1.Cursor = Cursors.Hand
         MetroRadioButton2.Cursor = Cursors.Hand
@@ -124,22 +126,22 @@ Public Class Main
         End If
     End Sub
 
-    Private Sub lblClientVersion_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub lblClientVersion_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lblClientVersion.LinkClicked
         Dim LoLClientVersion As String = MasteryManager.GetLoLClientVersion()
         If Not (LoLClientVersion Is Nothing OrElse String.Empty.Equals(LoLClientVersion)) Then
             MetroMessageBox.Show(Me, "Last succesfull Client Version: " & LoLClientVersion, "Client Version", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
     End Sub
 
-    Private Sub PictureBox2_Click_1(sender As Object, e As EventArgs)
+    Private Sub PictureBox2_Click_1(sender As Object, e As EventArgs) Handles PictureBox2.Click
         Me.cboStats.SelectedItem = MasteryManager.ROLE_STATS.Fighter.ToString
     End Sub
 
-    Private Sub PictureBox1_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click
         Me.cboStats.SelectedItem = MasteryManager.ROLE_STATS.Mage.ToString
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         Me.cboStats.SelectedItem = MasteryManager.ROLE_STATS.Mage.ToString
     End Sub
 
@@ -157,7 +159,8 @@ Public Class Main
 
     Private Sub MetroRadioButton3_CheckedChanged(sender As Object, e As EventArgs) Handles MetroRadioButton3.CheckedChanged
         If Me.MetroRadioButton3.Checked = True Then
-            Me._MasteryManager.SetAssignMasteries(Me.MetroRadioButton1.Checked, Me.MetroRadioButton2.Checked, Me.MetroRadioButton3.Checked)
+            ' The designer checks this button before Load creates the manager.
+            Me._MasteryManager?.SetAssignMasteries(Me.MetroRadioButton1.Checked, Me.MetroRadioButton2.Checked, Me.MetroRadioButton3.Checked)
         End If
     End Sub
 
@@ -175,17 +178,16 @@ Public Class Main
 
     Private Sub cboStats_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboStats.SelectedIndexChanged
         Dim p As Point = Me.MetroButton1.Location
-        ' Each selection change shifts the button right by the combo width plus an 8 px gap. With
-        ' the designer size that is 196 + 8 = 204 px, and the shifts add up over repeated changes.
-        p.X = p.X + Me.cboStats.Width + 8
+        ' Each selection change places the button right of the combo, with an 8 px gap.
+        p.X = Me.cboStats.Location.X + Me.cboStats.Width + 8
         Me.MetroButton1.Location = p
     End Sub
 
-    Private Sub lblStats_Click(sender As Object, e As EventArgs)
+    Private Sub lblStats_Click(sender As Object, e As EventArgs) Handles lblStats.Click
         Me.cboStats.SelectedItem = MasteryManager.ROLE_STATS.Mage.ToString
     End Sub
 
-    Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
         Me.cboStats.SelectedItem = MasteryManager.ROLE_STATS.Tank.ToString
     End Sub
 
@@ -201,6 +203,7 @@ Public Class Main
     End Sub
 
     Private Sub Main_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        Me._Timer.Stop()
     End Sub
 
 End Class
