@@ -6,7 +6,7 @@
 set -e
 cd "$(dirname "$0")"
 port=${PORT:-8080}
-export http_proxy=http://127.0.0.1:$port MONO_IOMAP=all
+export http_proxy=http://127.0.0.1:$port
 pids=
 trap 'kill $pids 2>/dev/null' EXIT
 
