@@ -2,6 +2,7 @@ Option Strict On
 Option Explicit On
 
 
+#If CONFIG <> "Admin" Then
 Namespace My
     
     Partial Friend Class MyApplication
@@ -22,3 +23,4 @@ Namespace My
         End Sub
     End Class
 End Namespace
+#End If

@@ -1,5 +1,6 @@
 Imports Microsoft.VisualBasic.ApplicationServices
 
+#If CONFIG = "Admin" Then
 Namespace My
     
     Partial Friend Class MyApplication
@@ -19,3 +20,4 @@ Namespace My
         End Sub
     End Class
 End Namespace
+#End If
