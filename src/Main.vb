@@ -165,9 +165,9 @@ Public Class Main
     End Sub
 
     Private Sub _Timer_Elapsed(sender As Object, e As Timers.ElapsedEventArgs) Handles _Timer.Elapsed
-        Me.eventshit()
+        Me.UpdateAssignMasteriesButton()
     End Sub
-    Private Sub eventshit()
+    Private Sub UpdateAssignMasteriesButton()
         ' The assign button is enabled only when this form's hash code differs from the manager's
         ' current hash. When they match, the button keeps its state.
         If Me.GetHashCode = Me._MasteryManager.GetCurrentHash() Then
