@@ -58,7 +58,6 @@ Public Class Main
             Dim appVersion As Version = Me._MasteryManager.GetAppVersion()
             Me.lblVersion.Text = "Version " & appVersion.ToString()
         Catch
-        Finally
         End Try
     End Sub
 
@@ -71,7 +70,6 @@ Public Class Main
                 Me.lblClientVersion.Text = "Client Version: " & LoLClientVersion
             End If
         Catch
-        Finally
         End Try
     End Sub
 
@@ -118,7 +116,6 @@ Public Class Main
                                                           "Show GitHub page?", "Newer app version", MessageBoxButtons.YesNo, MessageBoxIcon.Information)
                 If result = DialogResult.Yes Then
                     Process.Start("https://releases.example/mastery-tool")
-                Else
                 End If
             Else
                 MetroMessageBox.Show(Me, "No newer version available. Your Client Version is " & VersionCurrent.ToString, "Version", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -170,8 +167,7 @@ Public Class Main
     Private Sub UpdateAssignMasteriesButton()
         ' The assign button is enabled only when this form's hash code differs from the manager's
         ' current hash. When they match, the button keeps its state.
-        If Me.GetHashCode = Me._MasteryManager.GetCurrentHash() Then
-        Else
+        If Me.GetHashCode <> Me._MasteryManager.GetCurrentHash() Then
             Me.btnAssignMasteries.Enabled = True
         End If
     End Sub
