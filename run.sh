@@ -6,12 +6,11 @@
 set -e
 cd "$(dirname "$0")"
 port=${PORT:-8080}
-export http_proxy=http://127.0.0.1:$port
 pids=
 trap 'kill $pids 2>/dev/null' EXIT
 
 install() {
-  command -v mono xvfb-run xauth xdotool gcc >/dev/null && [ -e /usr/include/X11/Xlib.h ] && return
+  [ "$(command -v mono xvfb-run xauth xdotool gcc | wc -l)" = 5 ] && [ -e /usr/include/X11/Xlib.h ] && return
   apt-get update && DEBIAN_FRONTEND=noninteractive apt-get install -y mono-complete xvfb xauth xdotool gcc libx11-dev
 }
 
@@ -25,6 +24,7 @@ display() {
 }
 
 web() {
+  export http_proxy=http://127.0.0.1:$port
   mono stubs/bin/Debug/net48/StandIns.exe web "$port" stubs/web &
   pids="$pids $!"
   for i in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/"$port") 2>/dev/null && return; sleep 0.2; done
