@@ -33,7 +33,7 @@ Partial Public Class Admin
     Private Function LoadMasteries() As Dictionary(Of String, RiotMastery)
         Dim masteryData As JObject
         Using client As New HttpClient()
-            masteryData = JObject.Parse(client.GetStringAsync(New Uri(CType(Me._Downloader.BaseUrl, Uri), "cdn/" & Me._Downloader.GetLatestVersion() & "/data/en_US/mastery.json")).Result)
+            masteryData = JObject.Parse(client.GetStringAsync(New Uri(Me._Downloader.BaseUrl, "cdn/" & Me._Downloader.GetLatestVersion() & "/data/en_US/mastery.json")).Result)
         End Using
         Dim masteries As Dictionary(Of String, RiotMastery) = masteryData("data").ToObject(Of Dictionary(Of String, RiotMastery))()
         Dim trees As List(Of JProperty) = masteryData("tree").Children(Of JProperty)().ToList()

@@ -15,14 +15,10 @@ Module ChampionGG
     ''' neither name is promoted and callers must write ChampionGG.Downloader.
     ''' </summary>
     Public Class Downloader
-        ''' <summary>
-        ''' Typed as Object though it holds a Uri, so callers must cast it before using any Uri
-        ''' member.
-        ''' </summary>
-        Public ReadOnly BaseUrl As Object = New Uri("http://www.champion.gg")
+        Public ReadOnly BaseUrl As New Uri("http://www.champion.gg")
 
         Public Function ScrapeChampions() As List(Of Models.Champion)
-            Dim document As HtmlDocument = New HtmlWeb().Load(CType(Me.BaseUrl, Uri))
+            Dim document As HtmlDocument = New HtmlWeb().Load(Me.BaseUrl)
             Return document.DocumentNode.Descendants("div").Where(Function(node) node.HasClass("champion")).Select(
                 Function(championNode) New Models.Champion With {.Key = Me.ExtractChampionKey(championNode), .Name = Me.ExtractChampionName(championNode), .Roles = Me.ExtractChampionRoles(championNode)}).ToList()
         End Function
@@ -40,12 +36,12 @@ Module ChampionGG
         End Function
 
         Public Function ScrapePatchNumber() As String
-            Dim document As HtmlDocument = New HtmlWeb().Load(CType(Me.BaseUrl, Uri))
+            Dim document As HtmlDocument = New HtmlWeb().Load(Me.BaseUrl)
             Return document.DocumentNode.Descendants("strong").FirstOrDefault(Function(node) node.HasClass("patch"))?.InnerText.Trim()
         End Function
 
         Public Function ScrapeChampionMasteries(ByVal championKey As String, ByVal role As String) As List(Of Models.MasteryPage)
-            Dim document As HtmlDocument = New HtmlWeb().Load(New Uri(CType(Me.BaseUrl, Uri), "champion/" & championKey & "/" & role))
+            Dim document As HtmlDocument = New HtmlWeb().Load(New Uri(Me.BaseUrl, "champion/" & championKey & "/" & role))
             Return document.DocumentNode.Descendants("div").Where(Function(node) node.HasClass("mastery-page")).Select(
                 Function(container) Me.BuildMasteryPage(championKey, role, [Enum].Parse(GetType(Stats), container.GetAttributeValue("data-stats", String.Empty)), Me.ExtractMasteries(container))).ToList()
         End Function

@@ -4,8 +4,8 @@ Imports Newtonsoft.Json
 
 Module DataDragon
     Public Class Downloader
-        Public ReadOnly BaseUrl As Object = New Uri("http://ddragon.leagueoflegends.com/")
-        Public ReadOnly BaseDirectory As Object
+        Public ReadOnly BaseUrl As New Uri("http://ddragon.leagueoflegends.com/")
+        Public ReadOnly BaseDirectory As DirectoryInfo
         Private _LatestVersion As String
 
         Public Sub New(ByVal baseDirectory As String)
@@ -18,11 +18,10 @@ Module DataDragon
         ''' </summary>
         Public Function DownloadMasteryImage(ByVal masteryID As String) As Boolean
             Try
-                Dim directory As DirectoryInfo = CType(Me.BaseDirectory, DirectoryInfo)
-                directory.Create()
+                Me.BaseDirectory.Create()
                 Using client As New HttpClient()
-                    Dim image As Byte() = client.GetByteArrayAsync(New Uri(CType(Me.BaseUrl, Uri), "cdn/" & Me.GetLatestVersion() & "/img/mastery/" & masteryID & ".png")).Result
-                    File.WriteAllBytes(Path.Combine(directory.FullName, masteryID & ".png"), image)
+                    Dim image As Byte() = client.GetByteArrayAsync(New Uri(Me.BaseUrl, "cdn/" & Me.GetLatestVersion() & "/img/mastery/" & masteryID & ".png")).Result
+                    File.WriteAllBytes(Path.Combine(Me.BaseDirectory.FullName, masteryID & ".png"), image)
                 End Using
                 Return True
             Catch
@@ -36,7 +35,7 @@ Module DataDragon
         Public Function GetLatestVersion() As String
             If Me._LatestVersion Is Nothing Then
                 Using client As New HttpClient()
-                    Me._LatestVersion = JsonConvert.DeserializeObject(Of List(Of String))(client.GetStringAsync(New Uri(CType(Me.BaseUrl, Uri), "api/versions.json")).Result)(0)
+                    Me._LatestVersion = JsonConvert.DeserializeObject(Of List(Of String))(client.GetStringAsync(New Uri(Me.BaseUrl, "api/versions.json")).Result)(0)
                 End Using
             End If
             Return Me._LatestVersion
